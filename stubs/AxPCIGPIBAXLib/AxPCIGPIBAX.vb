@@ -8,8 +8,8 @@ Public Class AxPCIGPIBAX
 	Implements System.ComponentModel.ISupportInitialize
 	
 	' この代用品独自のステータス (0 = 正常終了)
-	Public Const ERR_NO_LISTENER As Short = 1 'アドレスに機器が無い
-	Public Const ERR_NO_REPLY As Short = 2 '読み出す応答が無い
+	Private Const ERR_NO_LISTENER As Short = 1 'アドレスに機器が無い
+	Private Const ERR_NO_REPLY As Short = 2 '読み出す応答が無い
 	
 	Private Const DEVICE_ADDRESS As String = "7" '計数器のGPIBアドレス (パネル設定)
 	
