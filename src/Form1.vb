@@ -282,8 +282,7 @@ Friend Class Form1
 	' in start up , Initialize application variable
 	Private Sub Form1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
-		' Option Strict Off lets the number 7 be stored as the string "7".
-		GpAdrsBuf = 7 ' Device address
+		GpAdrsBuf = "7" ' Device address
 		SC7205GpAddress.Text = GpAdrsBuf
 		
 		MyGpibAdrs = 1 'Controller address
